@@ -83,6 +83,7 @@ Partial Class frmDocumentComposerApplication
         Me.TextBox16 = New System.Windows.Forms.TextBox
         Me.cmdReadOptions = New System.Windows.Forms.Button
         Me.cmdSaveOptions = New System.Windows.Forms.Button
+        Me.cmdDisplayOptions = New System.Windows.Forms.Button
         Me.TextBox10 = New System.Windows.Forms.TextBox
         Me.txtLicense = New System.Windows.Forms.TextBox
         Me.Panel7 = New System.Windows.Forms.Panel
@@ -715,6 +716,15 @@ Partial Class frmDocumentComposerApplication
         Me.cmdSaveOptions.Text = "Save Options"
         Me.cmdSaveOptions.UseVisualStyleBackColor = True
         '
+        'cmdDisplayOptions
+        '
+        Me.cmdDisplayOptions.Location = New System.Drawing.Point(113, 53)
+        Me.cmdDisplayOptions.Name = "cmdDisplayOptions"
+        Me.cmdDisplayOptions.Size = New System.Drawing.Size(87, 23)
+        Me.cmdDisplayOptions.TabIndex = 8
+        Me.cmdDisplayOptions.Text = "Display Options"
+        Me.cmdDisplayOptions.UseVisualStyleBackColor = True
+        '
         'TextBox10
         '
         Me.TextBox10.BackColor = System.Drawing.Color.WhiteSmoke
@@ -742,6 +752,7 @@ Partial Class frmDocumentComposerApplication
         Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel7.Controls.Add(Me.txtOptionsfile)
         Me.Panel7.Controls.Add(Me.cmdReadOptions)
+        Me.Panel7.Controls.Add(Me.cmdDisplayOptions)
         Me.Panel7.Controls.Add(Me.cmdSaveOptions)
         Me.Panel7.Location = New System.Drawing.Point(15, 535)
         Me.Panel7.Name = "Panel7"
@@ -880,6 +891,7 @@ Partial Class frmDocumentComposerApplication
     Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
     Friend WithEvents cmdReadOptions As System.Windows.Forms.Button
     Friend WithEvents cmdSaveOptions As System.Windows.Forms.Button
+    Friend WithEvents cmdDisplayOptions As System.Windows.Forms.Button
     Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
     Friend WithEvents txtLicense As System.Windows.Forms.TextBox
     Friend WithEvents Panel7 As System.Windows.Forms.Panel

@@ -37,7 +37,7 @@ Public Class frmDocumentComposerApplication
 
         ' The default input file sits in the parent of the current directory. For example,
         ' C:\app\bin gives C:\app\input.html, and C:\ gives C:\input.html.
-        Dim i = Environment.CurrentDirectory.LastIndexOf("\")
+        Dim i = Environment.CurrentDirectory.LastIndexOf(Path.DirectorySeparatorChar)
         inputfile = Environment.CurrentDirectory.Substring(0, i) & "\input.html"
         txtLicense.Text = Environment.CurrentDirectory & "\alviren.lic"
 
@@ -627,6 +627,13 @@ Public Class frmDocumentComposerApplication
             Exit Sub
         End Try
         MsgBox(msg)
+    End Sub
+
+    ' Recognize when Display Options button is clicked
+
+    '------------------------------------------
+    Private Sub cmdDisplayOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDisplayOptions.Click
+        displayOptions()
     End Sub
 
     ' Recognize when Save Options button is clicked
