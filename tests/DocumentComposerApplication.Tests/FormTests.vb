@@ -60,7 +60,8 @@ Public Class FormTests
         Assert.Empty(Run(AddressOf f.cmdOpen.PerformClick, Sub(d) Pick(d, other)))
         Assert.Equal("Input file: " & other, f.txtInputStatus.Text)
         Assert.Contains("<p>other</p>", f.rtxtInput.Text)
-        Run(AddressOf f.cmdOpen.PerformClick, Sub(d) d.DialogResult = DialogResult.Cancel)
+        File.Delete(other)
+        Assert.Empty(Run(AddressOf f.cmdOpen.PerformClick, Sub(d) d.DialogResult = DialogResult.Cancel))
         Assert.Equal("Input file: " & other, f.txtInputStatus.Text)
     End Sub
 
@@ -93,16 +94,19 @@ Public Class FormTests
         f.txtOptionsfile.Text = Path.Combine(folder, "options.xml")
         f.txtPointsize.Text = "30"
         f.cboImagetype.SelectedItem = "png"
+        f.cboOutputtype.SelectedItem = "Image tags"
         Assert.Empty(Run(AddressOf f.cmdSaveOptions.PerformClick))
         Dim saved = XElement.Load(f.txtOptionsfile.Text)
         Assert.Equal("30", saved.Element("PointSize").Value)
         Assert.Equal("--port", saved.Element("InputDoc").Value)
         f.txtPointsize.Text = "12"
         f.cboImagetype.SelectedItem = "eps"
+        f.cboOutputtype.SelectedItem = "MathML tags"
         f.rtxtInput.Clear()
         Assert.Empty(Run(AddressOf f.cmdReadOptions.PerformClick))
         Assert.Equal("30", f.txtPointsize.Text)
         Assert.Equal("png", f.cboImagetype.SelectedItem)
+        Assert.Equal("Image tags", f.cboOutputtype.SelectedItem)
         Assert.Contains(Sample, f.rtxtInput.Text)
     End Sub
 
@@ -180,18 +184,23 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Sub Generate_BadValues_AreReportedTogether_AndDefaultsAreUsed()
+    Sub Generate_BadValues_AreReportedTogetherUnlessMute_AndDefaultsAreUsed()
         Dim f = OpenLicensed()
         f.txtPointsize.Text = "big"
         f.cboDPI.Text = "high"
         f.cboForeground.Text = "blurple"
-        Dim shown = Generate().Single()
-        Assert.StartsWith("Messages were generated setting equation composer parameters:", shown)
-        Assert.Contains("pointsize should be a double. Will use default value.", shown)
-        Assert.Contains("dpi should be an integer. Will use default value.", shown)
-        Assert.Contains("Unknown color: blurple", shown)
+        f.cboVerbosity.SelectedItem = "debug"
+        Dim shown = Generate()
+        Assert.Equal(2, shown.Count)
+        Assert.StartsWith("Messages were generated setting equation composer parameters:", shown(0))
+        Assert.Contains("pointsize should be a double. Will use default value.", shown(0))
+        Assert.Contains("dpi should be an integer. Will use default value.", shown(0))
+        Assert.Contains("Unknown color: blurple", shown(0))
+        Assert.Equal("2 equation(s) processed.", shown(1))
         Assert.Contains("mathsize=""24pt""", File.ReadAllText("out.html"))
         Assert.Equal("Images saved to _images", f.txtOutputStatus.Text)
+        f.cboVerbosity.SelectedItem = "mute"
+        Assert.Empty(Generate())
     End Sub
 
     <Fact>
