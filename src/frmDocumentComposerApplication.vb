@@ -156,8 +156,8 @@ Public Class frmDocumentComposerApplication
 
         If dc.GetLastMessage <> "" And cboVerbosity.SelectedItem <> "mute" Then
             MsgBox(dc.GetLastMessage)
-            dc.ClearLastMessage()
         End If
+        dc.ClearLastMessage()
 
         Return True
 
@@ -574,16 +574,19 @@ Public Class frmDocumentComposerApplication
             chkFontmetrics.Checked = dc.IsFontMetricsEnabled()
             chkAlttext.Checked = dc.IsAltTextEnabled()
             cboBasefont.Text = dc.GetBaseFont()
-            ' The check boxes that enable the font and log paths are left as they are. setOptions
-            ' sends these paths only while their box is checked, so a read value can be dropped on
-            ' the next call.
+            ' setOptions sends the font and log paths only while their box is checked, so each box
+            ' is checked when a path was read, and the path is kept on the next call.
             txtFontconfig.Text = dc.GetFontConfig()
+            cboFontconfig.Checked = txtFontconfig.Text <> ""
             txtFontinfo.Text = dc.GetFontInfo()
+            cboFontinfo.Checked = txtFontinfo.Text <> ""
             txtFontencodingsdir.Text = dc.GetFontEncodingsDir()
+            cboFontencodingsdir.Checked = txtFontencodingsdir.Text <> ""
             txtImagefolder.Text = dc.GetImageFolder()
             txtImagename.Text = dc.GetImageName()
             cboImagetype.SelectedItem = dc.GetImageType()
             txtLogfile.Text = dc.GetLogfile()
+            cboLogfile.Checked = txtLogfile.Text <> ""
             cboVerbosity.SelectedItem = dc.GetVerbosity()
         Catch ex As Exception
             MsgBox("Problem getting document composer parameters:" & Environment.NewLine & dc.GetLastMessage)

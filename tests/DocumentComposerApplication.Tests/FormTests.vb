@@ -73,6 +73,13 @@ Public Class FormTests
         Assert.Contains(tag, File.ReadAllText("out.html"))
         Assert.Contains(tag, f.rtxtOutput.Text)
         Assert.Equal("Images saved to _images", f.txtOutputStatus.Text)
+        ' A message muted in one run is not shown after a later one.
+        f.cboVerbosity.SelectedItem = "mute"
+        File.WriteAllText("--port", "<p>none</p>")
+        Assert.Empty(Generate())
+        File.WriteAllText("--port", Sample)
+        f.cboVerbosity.SelectedItem = "normal"
+        Assert.Empty(Generate())
     End Sub
 
     <Fact>
@@ -95,10 +102,13 @@ Public Class FormTests
         f.txtPointsize.Text = "30"
         f.cboImagetype.SelectedItem = "png"
         f.cboOutputtype.SelectedItem = "Image tags"
+        f.cboLogfile.Checked = True
+        f.txtLogfile.Text = "run.log"
         Assert.Empty(Run(AddressOf f.cmdSaveOptions.PerformClick))
         Dim saved = XElement.Load(f.txtOptionsfile.Text)
         Assert.Equal("30", saved.Element("PointSize").Value)
         Assert.Equal("--port", saved.Element("InputDoc").Value)
+        f.cboLogfile.Checked = False
         f.txtPointsize.Text = "12"
         f.cboImagetype.SelectedItem = "eps"
         f.cboOutputtype.SelectedItem = "MathML tags"
@@ -108,6 +118,9 @@ Public Class FormTests
         Assert.Equal("png", f.cboImagetype.SelectedItem)
         Assert.Equal("Image tags", f.cboOutputtype.SelectedItem)
         Assert.Contains(Sample, f.rtxtInput.Text)
+        ' A path read from the file is kept by the next save.
+        Assert.Empty(Run(AddressOf f.cmdSaveOptions.PerformClick))
+        Assert.Equal("run.log", XElement.Load(f.txtOptionsfile.Text).Element("LogFile").Value)
     End Sub
 
     <Fact>
