@@ -46,15 +46,15 @@ Partial Class frmDocumentComposerApplication
         Me.txtInputStatus = New System.Windows.Forms.TextBox
         Me.cmdOpen = New System.Windows.Forms.Button
         Me.Panel2 = New System.Windows.Forms.Panel
-        Me.cboFontconfig = New System.Windows.Forms.CheckBox
-        Me.cboFontinfo = New System.Windows.Forms.CheckBox
-        Me.cboFontencodingsdir = New System.Windows.Forms.CheckBox
+        Me.chkFontconfig = New System.Windows.Forms.CheckBox
+        Me.chkFontinfo = New System.Windows.Forms.CheckBox
+        Me.chkFontencodingsdir = New System.Windows.Forms.CheckBox
         Me.txtFontinfo = New System.Windows.Forms.TextBox
         Me.txtFontconfig = New System.Windows.Forms.TextBox
         Me.Panel3 = New System.Windows.Forms.Panel
-        Me.txtVerbosity = New System.Windows.Forms.Label
+        Me.lblVerbosity = New System.Windows.Forms.Label
         Me.cboVerbosity = New System.Windows.Forms.ComboBox
-        Me.cboLogfile = New System.Windows.Forms.CheckBox
+        Me.chkLogfile = New System.Windows.Forms.CheckBox
         Me.txtLogfile = New System.Windows.Forms.TextBox
         Me.cboOutputtype = New System.Windows.Forms.ComboBox
         Me.lblOutputtype = New System.Windows.Forms.Label
@@ -321,10 +321,10 @@ Partial Class frmDocumentComposerApplication
         '
         Me.Panel2.BackColor = System.Drawing.Color.WhiteSmoke
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel2.Controls.Add(Me.cboFontconfig)
-        Me.Panel2.Controls.Add(Me.cboFontinfo)
+        Me.Panel2.Controls.Add(Me.chkFontconfig)
+        Me.Panel2.Controls.Add(Me.chkFontinfo)
         Me.Panel2.Controls.Add(Me.txtFontencodingsdir)
-        Me.Panel2.Controls.Add(Me.cboFontencodingsdir)
+        Me.Panel2.Controls.Add(Me.chkFontencodingsdir)
         Me.Panel2.Controls.Add(Me.txtFontinfo)
         Me.Panel2.Controls.Add(Me.txtFontconfig)
         Me.Panel2.Controls.Add(Me.cboDPI)
@@ -342,41 +342,41 @@ Partial Class frmDocumentComposerApplication
         Me.Panel2.Size = New System.Drawing.Size(316, 256)
         Me.Panel2.TabIndex = 9
         '
-        'cboFontconfig
+        'chkFontconfig
         '
-        Me.cboFontconfig.AutoSize = True
-        Me.cboFontconfig.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cboFontconfig.ForeColor = System.Drawing.Color.SteelBlue
-        Me.cboFontconfig.Location = New System.Drawing.Point(13, 165)
-        Me.cboFontconfig.Name = "cboFontconfig"
-        Me.cboFontconfig.Size = New System.Drawing.Size(105, 20)
-        Me.cboFontconfig.TabIndex = 15
-        Me.cboFontconfig.Text = "Font config"
-        Me.cboFontconfig.UseVisualStyleBackColor = True
+        Me.chkFontconfig.AutoSize = True
+        Me.chkFontconfig.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkFontconfig.ForeColor = System.Drawing.Color.SteelBlue
+        Me.chkFontconfig.Location = New System.Drawing.Point(13, 165)
+        Me.chkFontconfig.Name = "chkFontconfig"
+        Me.chkFontconfig.Size = New System.Drawing.Size(105, 20)
+        Me.chkFontconfig.TabIndex = 15
+        Me.chkFontconfig.Text = "Font config"
+        Me.chkFontconfig.UseVisualStyleBackColor = True
         '
-        'cboFontinfo
+        'chkFontinfo
         '
-        Me.cboFontinfo.AutoSize = True
-        Me.cboFontinfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cboFontinfo.ForeColor = System.Drawing.Color.SteelBlue
-        Me.cboFontinfo.Location = New System.Drawing.Point(13, 195)
-        Me.cboFontinfo.Name = "cboFontinfo"
-        Me.cboFontinfo.Size = New System.Drawing.Size(88, 20)
-        Me.cboFontinfo.TabIndex = 17
-        Me.cboFontinfo.Text = "Font info"
-        Me.cboFontinfo.UseVisualStyleBackColor = True
+        Me.chkFontinfo.AutoSize = True
+        Me.chkFontinfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkFontinfo.ForeColor = System.Drawing.Color.SteelBlue
+        Me.chkFontinfo.Location = New System.Drawing.Point(13, 195)
+        Me.chkFontinfo.Name = "chkFontinfo"
+        Me.chkFontinfo.Size = New System.Drawing.Size(88, 20)
+        Me.chkFontinfo.TabIndex = 17
+        Me.chkFontinfo.Text = "Font info"
+        Me.chkFontinfo.UseVisualStyleBackColor = True
         '
-        'cboFontencodingsdir
+        'chkFontencodingsdir
         '
-        Me.cboFontencodingsdir.AutoSize = True
-        Me.cboFontencodingsdir.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cboFontencodingsdir.ForeColor = System.Drawing.Color.SteelBlue
-        Me.cboFontencodingsdir.Location = New System.Drawing.Point(13, 225)
-        Me.cboFontencodingsdir.Name = "cboFontencodingsdir"
-        Me.cboFontencodingsdir.Size = New System.Drawing.Size(135, 20)
-        Me.cboFontencodingsdir.TabIndex = 19
-        Me.cboFontencodingsdir.Text = "Font encodings"
-        Me.cboFontencodingsdir.UseVisualStyleBackColor = True
+        Me.chkFontencodingsdir.AutoSize = True
+        Me.chkFontencodingsdir.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkFontencodingsdir.ForeColor = System.Drawing.Color.SteelBlue
+        Me.chkFontencodingsdir.Location = New System.Drawing.Point(13, 225)
+        Me.chkFontencodingsdir.Name = "chkFontencodingsdir"
+        Me.chkFontencodingsdir.Size = New System.Drawing.Size(135, 20)
+        Me.chkFontencodingsdir.TabIndex = 19
+        Me.chkFontencodingsdir.Text = "Font encodings"
+        Me.chkFontencodingsdir.UseVisualStyleBackColor = True
         '
         'txtFontinfo
         '
@@ -396,9 +396,9 @@ Partial Class frmDocumentComposerApplication
         '
         Me.Panel3.BackColor = System.Drawing.Color.WhiteSmoke
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Controls.Add(Me.txtVerbosity)
+        Me.Panel3.Controls.Add(Me.lblVerbosity)
         Me.Panel3.Controls.Add(Me.cboVerbosity)
-        Me.Panel3.Controls.Add(Me.cboLogfile)
+        Me.Panel3.Controls.Add(Me.chkLogfile)
         Me.Panel3.Controls.Add(Me.txtLogfile)
         Me.Panel3.Controls.Add(Me.cboOutputtype)
         Me.Panel3.Controls.Add(Me.lblOutputtype)
@@ -419,16 +419,16 @@ Partial Class frmDocumentComposerApplication
         Me.Panel3.Size = New System.Drawing.Size(316, 284)
         Me.Panel3.TabIndex = 21
         '
-        'txtVerbosity
+        'lblVerbosity
         '
-        Me.txtVerbosity.AutoSize = True
-        Me.txtVerbosity.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtVerbosity.ForeColor = System.Drawing.Color.SteelBlue
-        Me.txtVerbosity.Location = New System.Drawing.Point(13, 252)
-        Me.txtVerbosity.Name = "txtVerbosity"
-        Me.txtVerbosity.Size = New System.Drawing.Size(75, 16)
-        Me.txtVerbosity.TabIndex = 99
-        Me.txtVerbosity.Text = "Verbosity"
+        Me.lblVerbosity.AutoSize = True
+        Me.lblVerbosity.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblVerbosity.ForeColor = System.Drawing.Color.SteelBlue
+        Me.lblVerbosity.Location = New System.Drawing.Point(13, 252)
+        Me.lblVerbosity.Name = "lblVerbosity"
+        Me.lblVerbosity.Size = New System.Drawing.Size(75, 16)
+        Me.lblVerbosity.TabIndex = 99
+        Me.lblVerbosity.Text = "Verbosity"
         '
         'cboVerbosity
         '
@@ -441,15 +441,15 @@ Partial Class frmDocumentComposerApplication
         Me.cboVerbosity.Size = New System.Drawing.Size(146, 21)
         Me.cboVerbosity.TabIndex = 31
         '
-        'cboLogfile
+        'chkLogfile
         '
-        Me.cboLogfile.AutoSize = True
-        Me.cboLogfile.Location = New System.Drawing.Point(13, 222)
-        Me.cboLogfile.Name = "cboLogfile"
-        Me.cboLogfile.Size = New System.Drawing.Size(80, 20)
-        Me.cboLogfile.TabIndex = 29
-        Me.cboLogfile.Text = "Log file"
-        Me.cboLogfile.UseVisualStyleBackColor = True
+        Me.chkLogfile.AutoSize = True
+        Me.chkLogfile.Location = New System.Drawing.Point(13, 222)
+        Me.chkLogfile.Name = "chkLogfile"
+        Me.chkLogfile.Size = New System.Drawing.Size(80, 20)
+        Me.chkLogfile.TabIndex = 29
+        Me.chkLogfile.Text = "Log file"
+        Me.chkLogfile.UseVisualStyleBackColor = True
         '
         'txtLogfile
         '
@@ -880,12 +880,12 @@ Partial Class frmDocumentComposerApplication
     Friend WithEvents txtFontinfo As System.Windows.Forms.TextBox
     Friend WithEvents txtFontconfig As System.Windows.Forms.TextBox
     Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
-    Friend WithEvents cboLogfile As System.Windows.Forms.CheckBox
-    Friend WithEvents cboFontconfig As System.Windows.Forms.CheckBox
-    Friend WithEvents cboFontinfo As System.Windows.Forms.CheckBox
-    Friend WithEvents cboFontencodingsdir As System.Windows.Forms.CheckBox
+    Friend WithEvents chkLogfile As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFontconfig As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFontinfo As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFontencodingsdir As System.Windows.Forms.CheckBox
     Friend WithEvents txtFontencodingsdir As System.Windows.Forms.TextBox
-    Friend WithEvents txtVerbosity As System.Windows.Forms.Label
+    Friend WithEvents lblVerbosity As System.Windows.Forms.Label
     Friend WithEvents cboVerbosity As System.Windows.Forms.ComboBox
     Friend WithEvents txtOptionsfile As System.Windows.Forms.TextBox
     Friend WithEvents TextBox16 As System.Windows.Forms.TextBox

@@ -266,7 +266,7 @@ Public Class frmDocumentComposerApplication
         End Try
 
         ' Only set this option if logging is requested
-        If cboLogfile.Checked Then
+        If chkLogfile.Checked Then
             Try
                 dc.SetLogFile(txtLogfile.Text)
             Catch ex As Exception
@@ -399,7 +399,7 @@ Public Class frmDocumentComposerApplication
 
         ' An unchecked box sends an empty string so that an earlier value is not kept. Failures
         ' while clearing are discarded without a message.
-        If cboFontconfig.Checked Then
+        If chkFontconfig.Checked Then
             Try
                 dc.SetFontConfig(txtFontconfig.Text)
             Catch ex As Exception
@@ -417,7 +417,7 @@ Public Class frmDocumentComposerApplication
             End Try
         End If
 
-        If cboFontinfo.Checked Then
+        If chkFontinfo.Checked Then
             Try
                 dc.SetFontInfo(txtFontinfo.Text)
             Catch ex As Exception
@@ -435,7 +435,7 @@ Public Class frmDocumentComposerApplication
             End Try
         End If
 
-        If cboFontencodingsdir.Checked Then
+        If chkFontencodingsdir.Checked Then
             Try
                 dc.SetFontEncodingsDir(txtFontencodingsdir.Text)
             Catch ex As Exception
@@ -577,16 +577,16 @@ Public Class frmDocumentComposerApplication
             ' setOptions sends the font and log paths only while their box is checked, so each box
             ' is checked when a path was read, and the path is kept on the next call.
             txtFontconfig.Text = dc.GetFontConfig()
-            cboFontconfig.Checked = txtFontconfig.Text <> ""
+            chkFontconfig.Checked = txtFontconfig.Text <> ""
             txtFontinfo.Text = dc.GetFontInfo()
-            cboFontinfo.Checked = txtFontinfo.Text <> ""
+            chkFontinfo.Checked = txtFontinfo.Text <> ""
             txtFontencodingsdir.Text = dc.GetFontEncodingsDir()
-            cboFontencodingsdir.Checked = txtFontencodingsdir.Text <> ""
+            chkFontencodingsdir.Checked = txtFontencodingsdir.Text <> ""
             txtImagefolder.Text = dc.GetImageFolder()
             txtImagename.Text = dc.GetImageName()
             cboImagetype.SelectedItem = dc.GetImageType()
             txtLogfile.Text = dc.GetLogfile()
-            cboLogfile.Checked = txtLogfile.Text <> ""
+            chkLogfile.Checked = txtLogfile.Text <> ""
             cboVerbosity.SelectedItem = dc.GetVerbosity()
         Catch ex As Exception
             MsgBox("Problem getting document composer parameters:" & Environment.NewLine & dc.GetLastMessage)
@@ -721,20 +721,20 @@ Public Class frmDocumentComposerApplication
         cboBackground.Text = "#" & r & g & b
     End Sub
 
-    Private Sub cboFontconfig_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFontconfig.CheckedChanged
-        txtFontconfig.Enabled = cboFontconfig.Checked
+    Private Sub chkFontconfig_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFontconfig.CheckedChanged
+        txtFontconfig.Enabled = chkFontconfig.Checked
     End Sub
 
-    Private Sub cboFontinfo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFontinfo.CheckedChanged
-        txtFontinfo.Enabled = cboFontinfo.Checked
+    Private Sub chkFontinfo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFontinfo.CheckedChanged
+        txtFontinfo.Enabled = chkFontinfo.Checked
     End Sub
 
-    Private Sub cboFontencodingsdir_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFontencodingsdir.CheckedChanged
-        txtFontencodingsdir.Enabled = cboFontencodingsdir.Checked
+    Private Sub chkFontencodingsdir_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFontencodingsdir.CheckedChanged
+        txtFontencodingsdir.Enabled = chkFontencodingsdir.Checked
     End Sub
 
-    Private Sub cboLogfile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLogfile.CheckedChanged
-        txtLogfile.Enabled = cboLogfile.Checked
+    Private Sub chkLogfile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLogfile.CheckedChanged
+        txtLogfile.Enabled = chkLogfile.Checked
     End Sub
 
 End Class

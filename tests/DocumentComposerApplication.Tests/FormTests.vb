@@ -102,13 +102,13 @@ Public Class FormTests
         f.txtPointsize.Text = "30"
         f.cboImagetype.SelectedItem = "png"
         f.cboOutputtype.SelectedItem = "Image tags"
-        f.cboLogfile.Checked = True
+        f.chkLogfile.Checked = True
         f.txtLogfile.Text = "run.log"
         Assert.Empty(Run(AddressOf f.cmdSaveOptions.PerformClick))
         Dim saved = XElement.Load(f.txtOptionsfile.Text)
         Assert.Equal("30", saved.Element("PointSize").Value)
         Assert.Equal("--port", saved.Element("InputDoc").Value)
-        f.cboLogfile.Checked = False
+        f.chkLogfile.Checked = False
         f.txtPointsize.Text = "12"
         f.cboImagetype.SelectedItem = "eps"
         f.cboOutputtype.SelectedItem = "MathML tags"
@@ -150,7 +150,7 @@ Public Class FormTests
     <Fact>
     Sub PathCheckBoxes_EnableTheirFields_AndAPathIsSentOnlyWhileChecked()
         Dim f = OpenLicensed()
-        For Each pair In {(f.cboFontconfig, f.txtFontconfig), (f.cboFontinfo, f.txtFontinfo), (f.cboFontencodingsdir, f.txtFontencodingsdir), (f.cboLogfile, f.txtLogfile)}
+        For Each pair In {(f.chkFontconfig, f.txtFontconfig), (f.chkFontinfo, f.txtFontinfo), (f.chkFontencodingsdir, f.txtFontencodingsdir), (f.chkLogfile, f.txtLogfile)}
             Assert.False(pair.Item2.Enabled)
             pair.Item1.Checked = True
             Assert.True(pair.Item2.Enabled)
@@ -159,15 +159,15 @@ Public Class FormTests
         Next
         f.txtFontconfig.Text = folder
         f.txtFontinfo.Text = folder
-        f.cboFontconfig.Checked = True
-        f.cboLogfile.Checked = True
+        f.chkFontconfig.Checked = True
+        f.chkLogfile.Checked = True
         f.txtLogfile.Text = "run.log"
         Assert.Empty(Generate())
         Dim listing = Run(AddressOf f.cmdDisplayOptions.PerformClick).Single()
         Assert.Contains("FontConfig: " & folder & Environment.NewLine, listing)
         Assert.Contains("FontInfo: " & Environment.NewLine, listing)
         Assert.Contains("2 equation(s)", File.ReadAllText("run.log"))
-        f.cboFontconfig.Checked = False
+        f.chkFontconfig.Checked = False
         Assert.Empty(Generate())
         Assert.Contains("FontConfig: " & Environment.NewLine, Run(AddressOf f.cmdDisplayOptions.PerformClick).Single())
     End Sub
