@@ -1,7 +1,6 @@
 Option Explicit On
 
 Imports System.IO
-Imports System.Drawing.Color
 
 Public Class frmDocumentComposerApplication
 
@@ -193,9 +192,7 @@ Public Class frmDocumentComposerApplication
             Exit Sub
         End If
 
-        Dim f = OpenFileDialog1.FileName.ToString()
-
-        inputfile = f
+        inputfile = OpenFileDialog1.FileName
 
         readInputFile()
     End Sub
@@ -556,7 +553,7 @@ Public Class frmDocumentComposerApplication
             txtLicense.Text = dc.GetLicense()
             inputfile = dc.GetInputDoc()
             ' The input view is reloaded so it shows the document the options file names.
-            Me.readInputFile()
+            readInputFile()
             cboForeground.Text = dc.GetForeground()
             cboBackground.Text = dc.GetBackground()
             txtPointsize.Text = dc.GetPointSize()
@@ -585,7 +582,7 @@ Public Class frmDocumentComposerApplication
             txtImagefolder.Text = dc.GetImageFolder()
             txtImagename.Text = dc.GetImageName()
             cboImagetype.SelectedItem = dc.GetImageType()
-            txtLogfile.Text = dc.GetLogfile()
+            txtLogfile.Text = dc.GetLogFile()
             chkLogfile.Checked = txtLogfile.Text <> ""
             cboVerbosity.SelectedItem = dc.GetVerbosity()
         Catch ex As Exception
